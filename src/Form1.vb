@@ -69,11 +69,20 @@ Public Class Form1
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("http://www.samplestudio.example")
+        OpenAddress("http://www.samplestudio.example")
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start("mailto:support@samplestudio.example")
+        OpenAddress("mailto:support@samplestudio.example")
+    End Sub
+
+    Private Sub OpenAddress(ByVal address As String)
+        Try
+            System.Diagnostics.Process.Start(address)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono's shell-execute fails on addresses, so the desktop's opener takes them instead.
+            System.Diagnostics.Process.Start("xdg-open", address)
+        End Try
     End Sub
 
     Private Sub btngetlinksfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngetlinksfile.Click
