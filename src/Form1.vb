@@ -87,17 +87,12 @@ Public Class Form1
 
     Private Sub btngetlinksfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngetlinksfile.Click
 
-        ' Opening the writer here creates or empties createdlinks.html in the current folder
-        ' before the dialog shows. A cancelled dialog therefore still leaves an empty file, and
-        ' the Else branch only closes it.
-        Dim sw As New IO.StreamWriter("createdlinks.html")
+        Dim sw As IO.StreamWriter = Nothing
         Dim filename As String
         Dim sr As IO.StreamReader
         Dim rowstring As String
         Dim splitrowstring() As String
         Dim CURLINK As String
-        ' These keep their values across rows, so a line without a comma reuses the previous row's
-        ' text. For "a.com,A" then "b.com", the second link reads "A".
         Dim url As String = ""
         Dim text As String = ""
         Dim writecontent As String
@@ -110,40 +105,45 @@ Public Class Form1
             txtlinksfilename.Text = OpenFileDialog1.FileName
             filename = OpenFileDialog1.FileName
             sr = New IO.StreamReader(filename)
-            ' An empty file skips the loop and leaves the page empty.
-            Do Until sr.EndOfStream
-                rowstring = sr.ReadLine()
-                ' The line splits at every comma and only the first two fields are used, so
-                ' "x.com,Hello, world" gives the text "Hello".
-                splitrowstring = rowstring.Split(New String() {","}, StringSplitOptions.None)
-                ' Reset for each row so the first field is always taken as the address.
-                ctr = 0
-                For Each s As String In splitrowstring
-                    Select Case ctr
-                        Case 0
-                            url = s
-                        Case 1
-                            text = s
-                    End Select
+            Try
+                ' Opening the writer creates or empties createdlinks.html in the current folder only once
+                ' the chosen file is open, so a cancelled dialog or an unreadable file leaves the page as it was.
+                sw = New IO.StreamWriter("createdlinks.html")
+                ' An empty file skips the loop and leaves the page empty.
+                Do Until sr.EndOfStream
+                    rowstring = sr.ReadLine()
+                    ' The line splits at its first comma only, so "x.com,Hello, world" gives the text
+                    ' "Hello, world".
+                    splitrowstring = rowstring.Split(New String() {","}, 2, StringSplitOptions.None)
+                    ' Reset for each row so the first field is always taken as the address, and a line
+                    ' without a comma gets no text.
+                    ctr = 0
+                    text = ""
+                    For Each s As String In splitrowstring
+                        Select Case ctr
+                            Case 0
+                                url = s
+                            Case 1
+                                text = s
+                        End Select
 
-                    ctr = ctr + 1
-                Next
-                ' The page gets a br tag so each link shows on its own line, while the text box
-                ' uses a line break instead.
-                writecontent = "<a href=""" & url & """>" & text & "</a>" & "<br/>"
-                CURLINK = "<a href=""" & url & """>" & text & "</a>" & Environment.NewLine
-                txtlinks.Text = txtlinks.Text & CURLINK
-                sw.WriteLine(writecontent)
-            Loop
-
-            ' Closing the writer flushes the buffered lines to the page.
-            sw.Close()
-            sr.Close()
+                        ctr = ctr + 1
+                    Next
+                    ' The page gets a br tag so each link shows on its own line, while the text box
+                    ' uses a line break instead.
+                    writecontent = "<a href=""" & url & """>" & text & "</a>" & "<br/>"
+                    CURLINK = "<a href=""" & url & """>" & text & "</a>" & Environment.NewLine
+                    txtlinks.Text = txtlinks.Text & CURLINK
+                    sw.WriteLine(writecontent)
+                Loop
+            Finally
+                ' Closing the writer flushes the buffered lines to the page, also when reading fails.
+                If sw IsNot Nothing Then sw.Close()
+                sr.Close()
+            End Try
             sw = Nothing
             sr = Nothing
             splitrowstring = Nothing
-        Else
-            sw.Close()
         End If
     End Sub
 

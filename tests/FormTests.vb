@@ -112,15 +112,15 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub LinksFileRowsKeepTheFirstTwoFieldsAndReuseTheLastText()
+    Public Sub LinksFileRowsSplitAtTheFirstCommaAndKeepTheirOwnText()
         IO.File.WriteAllText("links.txt", "a.example,Hello, world" & vbLf & "b.example" & vbLf)
         ShowForm()
         GetLinksFile("links.txt", "Open")
-        Assert.Equal({"<a href=""a.example"">Hello</a><br/>", "<a href=""b.example"">Hello</a><br/>"}, IO.File.ReadAllLines("createdlinks.html"))
+        Assert.Equal({"<a href=""a.example"">Hello, world</a><br/>", "<a href=""b.example""></a><br/>"}, IO.File.ReadAllLines("createdlinks.html"))
     End Sub
 
     <Fact>
-    Public Sub CancelledDialogEmptiesTheBoxesAndThePage()
+    Public Sub CancelledDialogEmptiesTheBoxesAndLeavesThePage()
         IO.File.WriteAllText("createdlinks.html", "old")
         ShowForm()
         form.txtlinks.Text = "old"
@@ -128,7 +128,7 @@ Public Class FormTests
         GetLinksFile("", "Cancel")
         Assert.Equal("", form.txtlinks.Text)
         Assert.Equal("", form.txtlinksfilename.Text)
-        Assert.Equal("", IO.File.ReadAllText("createdlinks.html"))
+        Assert.Equal("old", IO.File.ReadAllText("createdlinks.html"))
     End Sub
 
     <Fact>
